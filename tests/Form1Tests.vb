@@ -1,0 +1,22 @@
+Public Class Form1Tests
+    Private Shared Function Field(form As Form1, name As String) As Object
+        Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    End Function
+
+    Private Shared Function Bricks(form As Form1, name As String) As Integer()
+        Return CType(Field(form, name), Integer(,)).Cast(Of Integer)().ToArray()
+    End Function
+
+    <Fact>
+    Public Sub StartCoversEveryBrickAndPicksAPhoto()
+        Using form As New Form1
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal("step number : 1", form.TextBox1.Text)
+            Dim k As Integer = Field(form, "k")
+            Assert.InRange(k, 1, 28)
+            Assert.NotNull(CType(Field(form, "photo"), Bitmap())(k))
+            Assert.Equal(6 * 8, Bricks(form, "brickwall").Count(Function(b) b = 1))
+        End Using
+    End Sub
+End Class
