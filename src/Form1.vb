@@ -84,6 +84,7 @@ mx:
         brickwall(m, n) = 0
         rndwall(m, n) = 0
         totn += 1
+        Me.Invalidate()
         'show the picture
         r = New Rectangle((m * sizup) - sizup, (n * sizup) - sizup, sizup, sizup)
         ' Photos must cover 396 by 528 pixels, or Clone fails.

@@ -19,4 +19,19 @@ Public Class Form1Tests
             Assert.Equal(6 * 8, Bricks(form, "brickwall").Count(Function(b) b = 1))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EachClickOpensOneBrickAndShufflesTheRest()
+        Using form As New Form1
+            form.Show()
+            Application.DoEvents()
+            For click = 1 To 5
+                form.Button1.PerformClick()
+            Next
+            Assert.Equal(6 * 8 - 5, Bricks(form, "brickwall").Count(Function(b) b = 1))
+            Assert.All(Bricks(form, "rndwall"), Sub(cell) Assert.Equal(0, cell))
+            Application.DoEvents()
+            Assert.Equal("step number : 6", form.TextBox1.Text)
+        End Using
+    End Sub
 End Class
