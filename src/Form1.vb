@@ -74,8 +74,9 @@ mx:
         n = Int(Rnd() * 8) + 1
         If totn >= 48 Then
             MsgBox(" 還猜不到 就太遜了吧")
-            ' The next Paint then picks a new photo and resets both walls.
+            ' The Paint that this asks for picks a new photo and resets both walls before the next click.
             started = False
+            Me.Invalidate()
             Exit Sub
         End If
         ' Retries until a covered tile comes up. The 48-step check above ends the game first, so

@@ -34,4 +34,31 @@ Public Class Form1Tests
             Assert.Equal("step number : 6", form.TextBox1.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheClickAfterTheLastBrickSaysSoAndANewRoundStarts()
+        Using form As New Form1, closer As New Timer With {.Interval = 100}
+            form.Show()
+            Application.DoEvents()
+            For click = 1 To 48
+                form.Button1.PerformClick()
+            Next
+            Assert.DoesNotContain(1, Bricks(form, "brickwall"))
+            Dim messages = 0
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                            box.Close()
+                                            messages += 1
+                                        Next
+                                    End Sub
+            closer.Start()
+            form.Button1.PerformClick()
+            closer.Stop()
+            Assert.Equal(1, messages)
+            Application.DoEvents()
+            Assert.Equal(0, Field(form, "totn"))
+            Assert.Equal(6 * 8, Bricks(form, "brickwall").Count(Function(b) b = 1))
+            Assert.Equal("step number : 1", form.TextBox1.Text)
+        End Using
+    End Sub
 End Class
