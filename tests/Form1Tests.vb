@@ -7,11 +7,15 @@ Public Class Form1Tests
         Return CType(Field(form, name), Integer(,)).Cast(Of Integer)().ToArray()
     End Function
 
+    Private Shared Function Shown() As Form1
+        Shown = New Form1
+        Shown.Show()
+        Application.DoEvents()
+    End Function
+
     <Fact>
     Public Sub StartCoversEveryBrickAndPicksAPhoto()
-        Using form As New Form1
-            form.Show()
-            Application.DoEvents()
+        Using form = Shown()
             Assert.Equal("step number : 1", form.TextBox1.Text)
             Dim k As Integer = Field(form, "k")
             Assert.InRange(k, 1, 28)
@@ -22,9 +26,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub EachClickOpensOneBrickAndShufflesTheRest()
-        Using form As New Form1
-            form.Show()
-            Application.DoEvents()
+        Using form = Shown()
             For click = 1 To 5
                 form.Button1.PerformClick()
             Next
@@ -37,9 +39,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TheClickAfterTheLastBrickSaysSoAndANewRoundStarts()
-        Using form As New Form1, closer As New Timer With {.Interval = 100}
-            form.Show()
-            Application.DoEvents()
+        Using form = Shown(), closer As New Timer With {.Interval = 100}
             For click = 1 To 48
                 form.Button1.PerformClick()
             Next
