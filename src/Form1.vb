@@ -8,7 +8,7 @@ Public Class Form1
 
     Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim g As Graphics
-        g = Me.CreateGraphics
+        g = e.Graphics
         Me.Size = New Size(1300, 700)
         If started Then
         Else
@@ -77,6 +77,7 @@ mx:
             ' The Paint that this asks for picks a new photo and resets both walls before the next click.
             started = False
             Me.Invalidate()
+            g.Dispose()
             Exit Sub
         End If
         ' Retries until a covered tile comes up. The 48-step check above ends the game first, so
@@ -91,6 +92,7 @@ mx:
         ' Photos must cover 396 by 528 pixels, or Clone fails.
         bmp = photo(k).Clone(r, photo(k).PixelFormat)
         g.DrawImage(bmp, r)
+        bmp.Dispose()
         'break bricks randomly
         For i = 1 To 6
             For j = 1 To 8
@@ -113,8 +115,10 @@ px:
                     On Error GoTo canteat
                     g.DrawImage(bmp, (i * 66) - 66, (j * 66) - 66)
 canteat:
+                    bmp.Dispose()
                 End If
             Next j
         Next i
+        g.Dispose()
     End Sub
 End Class
