@@ -7,8 +7,6 @@ Public Class Form1
     Dim started As Boolean
 
     Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
-        Dim g As Graphics
-        g = e.Graphics
         Me.Size = New Size(1300, 700)
         If started Then
         Else
