@@ -103,7 +103,7 @@ px:
                     ' 2.
                     m = ((rndno - 1) Mod 6) + 1
                     n = Int((rndno - 1) / 6) + 1
-                    q = New Rectangle((m * 66) - 66, (n * 66) - 66, 66, 66)
+                    q = New Rectangle((m * sizup) - sizup, (n * sizup) - sizup, sizup, sizup)
                     ' Each covered cell takes a distinct source tile that is still covered. The
                     ' count of 1s left in rndwall equals the number of covered cells, so this
                     ' retry always finds one.
@@ -111,7 +111,7 @@ px:
                     rndwall(m, n) = 0
                     bmp = photo(k).Clone(q, photo(k).PixelFormat)
                     On Error GoTo canteat
-                    g.DrawImage(bmp, (i * 66) - 66, (j * 66) - 66)
+                    g.DrawImage(bmp, (i * sizup) - sizup, (j * sizup) - sizup)
 canteat:
                     bmp.Dispose()
                 End If
