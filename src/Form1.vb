@@ -1,5 +1,5 @@
 Public Class Form1
-    Dim totn, n, m, k, i, j, sizup, rndno As Object
+    Dim totn, n, m, k, i, j, bricksize, rndno As Object
     Dim photo(28) As Bitmap
     Dim bmp As Bitmap
     Dim brickwall(6, 8) As Integer
@@ -10,7 +10,7 @@ Public Class Form1
         Me.Size = New Size(1300, 700)
         If started Then
         Else
-            sizup = 66
+            bricksize = 66
             photo(1) = My.Resources.Michael
             photo(2) = My.Resources.Wily
             photo(3) = My.Resources.Joshua
@@ -86,7 +86,7 @@ mx:
         totn += 1
         Me.Invalidate()
         'show the picture
-        r = New Rectangle((m * sizup) - sizup, (n * sizup) - sizup, sizup, sizup)
+        r = New Rectangle((m * bricksize) - bricksize, (n * bricksize) - bricksize, bricksize, bricksize)
         ' Photos must cover 396 by 528 pixels, or Clone fails.
         bmp = photo(k).Clone(r, photo(k).PixelFormat)
         g.DrawImage(bmp, r)
@@ -103,7 +103,7 @@ px:
                     ' 2.
                     m = ((rndno - 1) Mod 6) + 1
                     n = Int((rndno - 1) / 6) + 1
-                    q = New Rectangle((m * sizup) - sizup, (n * sizup) - sizup, sizup, sizup)
+                    q = New Rectangle((m * bricksize) - bricksize, (n * bricksize) - bricksize, bricksize, bricksize)
                     ' Each covered cell takes a distinct source tile that is still covered. The
                     ' count of 1s left in rndwall equals the number of covered cells, so this
                     ' retry always finds one.
@@ -111,7 +111,7 @@ px:
                     rndwall(m, n) = 0
                     bmp = photo(k).Clone(q, photo(k).PixelFormat)
                     On Error GoTo canteat
-                    g.DrawImage(bmp, (i * sizup) - sizup, (j * sizup) - sizup)
+                    g.DrawImage(bmp, (i * bricksize) - bricksize, (j * bricksize) - bricksize)
 canteat:
                     bmp.Dispose()
                 End If
