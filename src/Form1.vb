@@ -66,7 +66,7 @@ Public Class Form1
                 If brickwall(i, j) = 0 Then rndwall(i, j) = 0
             Next
         Next
-mx:
+pickbrick:
         'break a brick
         m = Int(Rnd() * 6) + 1
         n = Int(Rnd() * 8) + 1
@@ -80,7 +80,7 @@ mx:
         End If
         ' Retries until a covered tile comes up. The 48-step check above ends the game first, so
         ' this never spins with no covered tile left.
-        If brickwall(m, n) < 1 Then GoTo mx
+        If brickwall(m, n) < 1 Then GoTo pickbrick
         brickwall(m, n) = 0
         rndwall(m, n) = 0
         totn += 1
@@ -97,7 +97,7 @@ mx:
                 If brickwall(i, j) = 0 Then
                 Else
                     Randomize()
-px:
+picktile:
                     rndno = Int(Rnd() * 48) + 1
                     ' Maps 1..48 to column 1..6 and row 1..8. For example, rndno 8 gives m 2 and n
                     ' 2.
@@ -107,12 +107,12 @@ px:
                     ' Each covered cell takes a distinct source tile that is still covered. The
                     ' count of 1s left in rndwall equals the number of covered cells, so this
                     ' retry always finds one.
-                    If rndwall(m, n) = 0 Then GoTo px
+                    If rndwall(m, n) = 0 Then GoTo picktile
                     rndwall(m, n) = 0
                     bmp = photo(k).Clone(q, photo(k).PixelFormat)
-                    On Error GoTo canteat
+                    On Error GoTo celldone
                     g.DrawImage(bmp, (i * bricksize) - bricksize, (j * bricksize) - bricksize)
-canteat:
+celldone:
                     bmp.Dispose()
                 End If
             Next j
