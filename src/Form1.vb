@@ -99,8 +99,8 @@ pickbrick:
                     Randomize()
 picktile:
                     rndno = Int(Rnd() * 48) + 1
-                    ' Maps 1..48 to column 1..6 and row 1..8. For example, rndno 8 gives m 2 and n
-                    ' 2.
+                    ' Maps 1..48 to column 1..6 and row 1..8. For example, rndno 8 gives
+                    ' m 2 and n 2.
                     m = ((rndno - 1) Mod 6) + 1
                     n = Int((rndno - 1) / 6) + 1
                     q = New Rectangle((m * bricksize) - bricksize, (n * bricksize) - bricksize, bricksize, bricksize)
